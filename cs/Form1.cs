@@ -159,6 +159,13 @@ namespace Program01
 		/// </summary>
 		private void SetFont()
 		{
+			// 前回のフォントを解放
+			if( controlFont != null )
+			{
+				controlFont.Dispose();
+				DMDLine1Font.Dispose();
+				DMDLine2Font.Dispose();
+			}
 			// フォント設定
 			controlFont				= new Font( "Arial", 7 );
 			DMDLine1Font			= new Font( "Microsoft Sans Serif", 7, FontStyle.Regular );

@@ -62,6 +62,9 @@ Public Class Form1
 
     Private Sub SetFont()
         'フォント指定
+        ' Release the fonts of the previous click before replacing them.
+        If controlFont IsNot Nothing Then controlFont.Dispose()
+        If DMDLineFont IsNot Nothing Then DMDLineFont.Dispose()
         controlFont = New Font("Consolas", 9)
         ' The chosen line is carried only by the font family; the greeting text is the same for
         ' both lines.
